@@ -34,7 +34,7 @@ Public Class Form1
 
 
             ' Create a new SmtpClient object
-            Dim smtpClient As New System.Net.Mail.SmtpClient("smtp.hostinger.com")
+            Dim smtpClient As New System.Net.Mail.SmtpClient()
 
             ' Enable SSL
             smtpClient.EnableSsl = True
