@@ -39,8 +39,8 @@ Public Class Form1
             ' Enable SSL
             smtpClient.EnableSsl = True
 
-            ' Set the credentials for the SMTP server
-            smtpClient.Credentials = New System.Net.NetworkCredential("<smtp-user>", "<smtp-password>")
+            ' Set the credentials for the SMTP server, from the program's config
+            smtpClient.Credentials = New System.Net.NetworkCredential(ConfigurationManager.AppSettings("SmtpUser"), ConfigurationManager.AppSettings("SmtpPassword"))
 
             ' Set the port
             smtpClient.Port = "587"

@@ -1,6 +1,6 @@
 ' "Email Report" against the SMTP stand-in (stubs/smtp_server.py), started and stopped here; the tests'
-' own config points the mail host at localhost, and run.sh leaves the stand-in's certificate in the
-' tests' folder, where xunit runs them.
+' own config points the mail host at localhost and names the login that the stand-in is started with; run.sh
+' leaves the stand-in's certificate in the tests' folder, where xunit runs them.
 Public Class EmailTests
     Implements IDisposable
 
@@ -11,7 +11,7 @@ Public Class EmailTests
     Private Sub StartServer(password As String)
         If Directory.Exists(mail) Then Directory.Delete(mail, True)
         server = Process.Start(New ProcessStartInfo("/usr/bin/python3", "../../../../stubs/smtp_server.py --cert cert.pem --key key.pem " &
-                                                    $"--user ""<smtp-user>"" --password ""{password}"" mail") With {
+                                                    $"--user ""tester"" --password ""{password}"" mail") With {
                                    .UseShellExecute = False, .RedirectStandardOutput = True})
         Assert.StartsWith("listening", server.StandardOutput.ReadLine())
         form.Show()
@@ -38,7 +38,7 @@ Public Class EmailTests
 
     <Fact>
     Public Sub EmailReportSendsTheFormAndItsFiles()
-        StartServer("<smtp-password>")
+        StartServer("test password")
         form.txtCompany.Text = "Acme Ltd"
         form.txtName.Text = "Jo Smith"
         form.txtPhone.Text = "555-0123"
@@ -66,7 +66,7 @@ Public Class EmailTests
 
     <Fact>
     Public Sub EmailReportWithAListedFileDeletedShowsTheErrorAndSendsNothing()
-        StartServer("<smtp-password>")
+        StartServer("test password")
         File.Delete(Listed("gone.txt", "gone"))
         Assert.StartsWith("Error:", ClickEmailReport())
         Assert.Empty(Directory.GetFiles(mail, "*.eml"))
