@@ -13,40 +13,42 @@ Public Class Form1
 
         Try
             ' Create a new MailMessage object
-            Dim mailMessage As New MailMessage()
+            Using mailMessage As New MailMessage()
 
-            ' Set the sender and recipient addresses
-            mailMessage.From = New MailAddress(Me.txtto.Text)
-            ' From and To are both the fixed support address in txtto, so the customer's address
-            ' reaches support only through the body's Email line.
-            mailMessage.To.Add(Me.txtto.Text)
+                ' Set the sender and recipient addresses
+                mailMessage.From = New MailAddress(Me.txtto.Text)
+                ' From and To are both the fixed support address in txtto, so the customer's address
+                ' reaches support only through the body's Email line.
+                mailMessage.To.Add(Me.txtto.Text)
 
-            ' Set the subject and body of the message
-            mailMessage.Subject = Me.txtsubj.Text
-            mailMessage.Body = $"Company: {txtCompany.Text}{vbCrLf}Contact: {txtName.Text}{vbCrLf}Phone: {txtPhone.Text}{vbCrLf}Email: {txtfrom.Text}{vbCrLf}Issue: {txtbody.Text}"
+                ' Set the subject and body of the message
+                mailMessage.Subject = Me.txtsubj.Text
+                mailMessage.Body = $"Company: {txtCompany.Text}{vbCrLf}Contact: {txtName.Text}{vbCrLf}Phone: {txtPhone.Text}{vbCrLf}Email: {txtfrom.Text}{vbCrLf}Issue: {txtbody.Text}"
 
-            ' Add attachments
-            For Each file As String In lstAttachments.Items
-                ' Each Attachment opens its file here, so a listed file deleted or locked since it
-                ' was picked throws into the general handler.
-                mailMessage.Attachments.Add(New Attachment(file))
-            Next
+                ' Add attachments
+                For Each file As String In lstAttachments.Items
+                    ' Each Attachment opens its file here, so a listed file deleted or locked since it
+                    ' was picked throws into the general handler.
+                    mailMessage.Attachments.Add(New Attachment(file))
+                Next
 
 
-            ' Create a new SmtpClient object
-            Dim smtpClient As New System.Net.Mail.SmtpClient()
+                ' Create a new SmtpClient object
+                Using smtpClient As New System.Net.Mail.SmtpClient()
 
-            ' Enable SSL
-            smtpClient.EnableSsl = True
+                    ' Enable SSL
+                    smtpClient.EnableSsl = True
 
-            ' Set the credentials for the SMTP server, from the program's config
-            smtpClient.Credentials = New System.Net.NetworkCredential(ConfigurationManager.AppSettings("SmtpUser"), ConfigurationManager.AppSettings("SmtpPassword"))
+                    ' Set the credentials for the SMTP server, from the program's config
+                    smtpClient.Credentials = New System.Net.NetworkCredential(ConfigurationManager.AppSettings("SmtpUser"), ConfigurationManager.AppSettings("SmtpPassword"))
 
-            ' Set the port
-            smtpClient.Port = "587"
+                    ' Set the port
+                    smtpClient.Port = "587"
 
-            ' Send the mail message
-            smtpClient.Send(mailMessage)
+                    ' Send the mail message
+                    smtpClient.Send(mailMessage)
+                End Using
+            End Using
 
             ' Display a success message
             MessageBox.Show("Email sent successfully!")
