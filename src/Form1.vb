@@ -43,7 +43,7 @@ Public Class Form1
                     smtpClient.Credentials = New System.Net.NetworkCredential(ConfigurationManager.AppSettings("SmtpUser"), ConfigurationManager.AppSettings("SmtpPassword"))
 
                     ' Set the port
-                    smtpClient.Port = "587"
+                    smtpClient.Port = 587
 
                     ' Send the mail message
                     smtpClient.Send(mailMessage)
